@@ -12,6 +12,7 @@ Public Class StartTests
             Assert.Equal(New String() {"Bakery", "Beverages", "Cereals and Grains", "Dairy", "Fruits", "Legumes and Nuts", "Snacks and Sweets", "Vegetables"}, f.ComboBox1.Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToArray())
             Assert.Equal(Range(1, 115), Numbers(f))
             Assert.Equal("Bagel, white", f.ListView1.Items(0).SubItems(2).Text)
+            Assert.Equal(New Color() {Color.Red, Color.Red, Color.Green, Color.Green, Color.Yellow}, f.ListView1.Items.Cast(Of ListViewItem)().Take(5).Select(Function(i) i.SubItems(1).BackColor).ToArray())
             Assert.False(f.ComboBox2.Enabled)
             Assert.False(f.ComboBox3.Enabled)
             For Each Bar As Panel In New Panel() {f.pnlIndex, f.pnlLoad100, f.pnlLoad}
