@@ -346,7 +346,7 @@ Public Class Form1
             If (CDbl(txtGLgr.Text) * 100) > 40 Then
                 pnlLoad100.Width = 360
                 pnlLoad1002.Width = 360 - pnlLoad100.Width
-                pnlLoad1002.Left = pnlLoad1002.Left + pnlLoad100.Width
+                pnlLoad1002.Left = pnlLoad100.Left + pnlLoad100.Width
             Else
                 ' 9 px per load unit, so a load of 40 fills the 360 px bar. Example: 0.15 per gram
                 ' is 15 per 100 g, which is yellow and 135 px wide.
@@ -379,7 +379,7 @@ Public Class Form1
             If (CDbl(txtGLgr.Text) * tbargm.Value) > 40 Then
                 pnlLoad.Width = 360
                 pnlLoad2.Width = 360 - pnlLoad.Width
-                pnlLoad2.Left = pnlLoad2.Left + pnlLoad.Width
+                pnlLoad2.Left = pnlLoad.Left + pnlLoad.Width
             Else
                 pnlLoad.Width = ((CDbl(txtGLgr.Text) * tbargm.Value) * 9)
                 pnlLoad2.Width = 360 - pnlLoad.Width
@@ -975,7 +975,11 @@ Public Class Form1
 
             'The units
 
-            txtUnits.Text = "grams/mL"
+            If rdoOunces.Checked = Checked Then
+                txtUnits.Text = "Ounces"
+            Else
+                txtUnits.Text = "grams/mL"
+            End If
 
             myCommand.CommandType = CommandType.Text
             'we set the connection because we dont want to set it at compile time 
@@ -1009,7 +1013,9 @@ Public Class Form1
             If myReader.IsDBNull(4) Then
 
                 ' With no Serve value the serving falls back to 100 g and 3 oz. Full bars with
-                ' "???" stay until txtGLgr is set below.
+                ' "???" stay until txtGLgr is set below. Clearing it first makes that setting
+                ' redraw them even when the text is the previous food's.
+                txtGLgr.Text = ""
                 tbargm.Value = 100
                 tbarOz.Value = 3
                 pnlLoad100.Width = 360
@@ -1083,7 +1089,8 @@ Public Class Form1
             End If
             ' txtGLgr is assigned after the serving is set, so its TextChanged handler redraws
             ' both load bars with the new serving weight. If the text equals the previous food's
-            ' text, no TextChanged fires and the bars keep what the serving code above left.
+            ' text, no TextChanged fires and the bars keep what the serving code above left
+            ' (for a food with no Serve it cleared the text, so a value here always fires it).
             If myReader.IsDBNull(2) Then
 
                 txtGLgr.Text = ""

@@ -69,6 +69,11 @@ Public Class RuleTests
 
             Assert.Equal(3D, f.updServing.Value)
             Assert.Equal(85, f.tbargm.Value)
+
+            ' Same load per gram as the food before: its 100 g bar is still drawn.
+            Pick(f, "Milk, full fat")
+            Pick(f, "Yogurt, plain")
+            AssertBar(f.pnlLoad100, Color.Green, 18, f.lblGL100, f.lblGL1002, "2.00", False)
         End Using
     End Sub
 
