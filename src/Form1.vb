@@ -429,16 +429,15 @@ Public Class Form1
     ''' </summary>
     Private Sub updServing_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updServing.ValueChanged
 
-        Dim Checked As Boolean = True
         'We find out which is checked Oz, gm, or nothing first 
-        If rdoGrams.Checked = Checked Then
+        If rdoGrams.Checked Then
             'We set the grams portion on regardless of how much it is set
             tbargm.Value = Convert.ToInt32(updServing.Value)
             ' 0.035274 ounces per gram. Assigning a Double to the Integer TrackBar.Value rounds to
             ' a whole number, so 100 g gives 3.53 and shows as 4 oz. 908 g gives 32.03 and rounds
             ' to 32, the ounce bar's maximum.
             tbarOz.Value = Convert.ToDouble(updServing.Value) * 0.035274
-        ElseIf rdoOunces.Checked = Checked Then
+        ElseIf rdoOunces.Checked Then
             'We set the ounces portion on regardless of how much it is set
             tbarOz.Value = Convert.ToInt32(updServing.Value)
             'sets the other bar properly
@@ -497,12 +496,11 @@ Public Class Form1
     ''' </summary>
     Private Sub tbargm_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbargm.Scroll
 
-        Dim Checked As Boolean = True
         'First we must set the gr and disp OZ e actual equivalent becuase it has been moved, we do this to avoid .xx numbers
         tbarOz.Value = tbargm.Value * 0.035274
 
         'Then fix the checked item (can also be done refrences to how the other one did it
-        If rdoGrams.Checked = Checked Then
+        If rdoGrams.Checked Then
             'We set the grams portion on regardless of how much it is set
             updServing.Value = tbargm.Value
 
@@ -555,12 +553,11 @@ Public Class Form1
 
 
         'Then we change the Disabled one, then we change updeatTBegin
-        Dim Checked As Boolean = True
         'First we must set the gr and disp OZ e actual equivalent becuase it has been moved, we do this to avoid .xx numbers
         tbargm.Value = tbarOz.Value * 28.3495231
 
         'Then fix the checked item (can also be done refrences to how the other one did it
-        If rdoOunces.Checked = Checked Then
+        If rdoOunces.Checked Then
             'We set the ounces portion on regardless of how much it is set
             updServing.Value = tbarOz.Value
         End If
@@ -602,7 +599,6 @@ Public Class Form1
 
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
 
-        Dim Checked As Boolean = True
         ' An empty search string does nothing and leaves the list as it was.
         If txtSearch.Text <> "" Then
 
@@ -633,7 +629,7 @@ Public Class Form1
                 ' rdoLess, rdoEqual and rdoGreat share the form as their container (rdoGrams and
                 ' rdoOunces sit in GroupBox4). So one of the three stays checked, rdoEqual by
                 ' default, and the command text is always set.
-                If rdoLess.Checked = Checked Then
+                If rdoLess.Checked Then
 
                     ' updGI.Value is joined into the text instead of bound, so the ? count stays
                     ' at four in every branch.
@@ -641,13 +637,13 @@ Public Class Form1
 
                     myCommand.CommandText = strSQL
 
-                ElseIf rdoEqual.Checked = Checked Then
+                ElseIf rdoEqual.Checked Then
 
                     Dim strSQL As String = "SELECT [#], Food, [GI Glucose] FROM [All foods Sorted] WHERE (Food LIKE ? OR [Food Type] LIKE ? OR [Food Sub Type] LIKE ? OR [Food Sub Sub Type] LIKE ?) AND ([GI Glucose] = " & updGI.Value & ")"
 
                     myCommand.CommandText = strSQL
 
-                ElseIf rdoGreat.Checked = Checked Then
+                ElseIf rdoGreat.Checked Then
 
                     Dim strSQL As String = "SELECT [#], Food, [GI Glucose] FROM [All foods Sorted] WHERE (Food LIKE ? OR [Food Type] LIKE ? OR [Food Sub Type] LIKE ? OR [Food Sub Sub Type] LIKE ?) AND ([GI Glucose] > " & updGI.Value & ")"
 
@@ -892,10 +888,8 @@ Public Class Form1
     ''' </summary>
     Private Sub rdoOunces_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoOunces.CheckedChanged
 
-        'The ch'ecked after caims like this bool A = turn
-        Dim Checked As Boolean = True
         'If the checked auto property is true then
-        If rdoOunces.Checked = Checked Then
+        If rdoOunces.Checked Then
             'Set tbarOz to be enabled
             tbarOz.Enabled = True
             'We set a false txt1002 to gram after it is not checked 
@@ -919,10 +913,8 @@ Public Class Form1
     ''' </summary>
     Private Sub rdoGrams_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoGrams.CheckedChanged
 
-        'The ch'ecked after caims like this bool A = turn
-        Dim Checked As Boolean = True
         'If the checked auto property is true then
-        If rdoGrams.Checked = Checked Then
+        If rdoGrams.Checked Then
             'Set tbargm to be enabled
             tbargm.Enabled = True
             'We set a false txt1002 to gram after it is not checked 
@@ -955,8 +947,6 @@ Public Class Form1
 
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp
 
-        Dim Checked As Boolean = True
-
         If ListView1.SelectedIndices.Count > 0 Then
 
             ' Items(0).Index is always 0, so this reads the first selected row. MultiSelect is off
@@ -975,7 +965,7 @@ Public Class Form1
 
             'The units
 
-            If rdoOunces.Checked = Checked Then
+            If rdoOunces.Checked Then
                 txtUnits.Text = "Ounces"
             Else
                 txtUnits.Text = "grams/mL"
@@ -1028,7 +1018,7 @@ Public Class Form1
                 pnlLoad2.Left = pnlLoad.Left + pnlLoad.Width
                 lblGL.Text = "???"
 
-                If rdoOunces.Checked = Checked Then
+                If rdoOunces.Checked Then
 
                     updServing.Value = 3
 
@@ -1045,7 +1035,7 @@ Public Class Form1
 
                 'End Experimental 
 
-                If rdoOunces.Checked = Checked Then
+                If rdoOunces.Checked Then
 
                     ' The serving box keeps the unrounded ounce figure, while the ounce bar above
                     ' holds the rounded one.
@@ -1138,10 +1128,8 @@ Public Class Form1
     ''' </summary>
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
 
-        'The ch'ecked after caims like this bool A = turn
-        Dim Checked As Boolean = True
         'If the checked auto property is true then
-        If CheckBox1.Checked = Checked Then
+        If CheckBox1.Checked Then
 
             lblGISearch.Visible = True
             rdoLess.Visible = True
