@@ -432,16 +432,16 @@ Public Class Form1
         'We find out which is checked Oz, gm, or nothing first 
         If rdoGrams.Checked Then
             'We set the grams portion on regardless of how much it is set
-            tbargm.Value = Convert.ToInt32(updServing.Value)
+            tbargm.Value = updServing.Value
             ' 0.035274 ounces per gram. Assigning a Double to the Integer TrackBar.Value rounds to
             ' a whole number, so 100 g gives 3.53 and shows as 4 oz. 908 g gives 32.03 and rounds
             ' to 32, the ounce bar's maximum.
-            tbarOz.Value = Convert.ToDouble(updServing.Value) * 0.035274
+            tbarOz.Value = updServing.Value * 0.035274
         ElseIf rdoOunces.Checked Then
             'We set the ounces portion on regardless of how much it is set
-            tbarOz.Value = Convert.ToInt32(updServing.Value)
+            tbarOz.Value = updServing.Value
             'sets the other bar properly
-            tbargm.Value = Convert.ToDouble(updServing.Value) * 28.3495231
+            tbargm.Value = updServing.Value * 28.3495231
 
         End If
 
@@ -897,8 +897,8 @@ Public Class Form1
             'The value of tbarOz is now the Ounce 
             updServing.Value = tbarOz.Value
             'the value and minimum and max are different for that unit
-            updServing.Maximum = "32"
-            updServing.Minimum = "0"
+            updServing.Maximum = tbarOz.Maximum
+            updServing.Minimum = 0
             'the other is disabled
             tbargm.Enabled = False
 
@@ -920,8 +920,8 @@ Public Class Form1
             'We set a false txt1002 to gram after it is not checked 
             txtUnits.Text = "grams/mL"
             'the value and minimum and max are different for that unit
-            updServing.Maximum = "908"
-            updServing.Minimum = "0"
+            updServing.Maximum = tbargm.Maximum
+            updServing.Minimum = 0
             'The value of tbargm is now the gram 
             updServing.Value = tbargm.Value
             'the other is disabled
