@@ -933,13 +933,9 @@ Public Class Form1
 
     Private Sub txtSearch_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
 
-        Dim KeyString As Int16 = Asc(e.KeyChar)
-
-
-        If KeyString = 13 Then
-            ' Enter (character 13) in the search box runs the same search as the button.
-            ' btnSearch_Click does not use the sender argument.
-            btnSearch_Click(VariantType.Null, e)
+        If e.KeyChar = ControlChars.Cr Then
+            ' Enter in the search box runs the same search as the button.
+            btnSearch_Click(sender, e)
         End If
 
     End Sub
