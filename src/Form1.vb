@@ -945,10 +945,9 @@ Public Class Form1
 
         If ListView1.SelectedIndices.Count > 0 Then
 
-            ' Items(0).Index is always 0, so this reads the first selected row. MultiSelect is off
-            ' in the designer, so that is the only selected row. SubItems(0) is the "#" key kept
-            ' in the zero-width Number column.
-            Dim FoodNUM As String = ListView1.SelectedItems(ListView1.Items(0).Index).SubItems(0).Text
+            ' MultiSelect is off in the designer, so the first selected row is the only one.
+            ' SubItems(0) is the "#" key kept in the zero-width Number column.
+            Dim FoodNUM As String = ListView1.SelectedItems(0).SubItems(0).Text
 
             ' The IsDBNull checks below go by position in this select list: 0 GI Glucose, 1 GL, 2
             ' GL per gram or mL, 3 GL per oz, 4 Serve, and 5 to 7 the three type columns.
