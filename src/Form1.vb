@@ -114,12 +114,12 @@ Public Class Form1
 
         'We clear the list (cause it might currently contain crap)
         'We read from the data base 
-        Dim Actual, Food As String
+        Dim FoodNUM, Food As String
         While myReader.Read()
 
             'we retieve data from the reader object via the "Array notation" 
 
-            Actual = myReader.Item("#")
+            FoodNUM = myReader.Item("#")
             Food = myReader.Item("Food")
             Dim item As ListViewItem
 
@@ -131,7 +131,7 @@ Public Class Form1
                 ' read back by ListView1_MouseUp. Subitem 1 stays blank so that only its colour
                 ' shows in the GI column. UseItemStyleForSubItems must be False or that BackColor
                 ' is ignored.
-                item = New ListViewItem(Actual, 0)
+                item = New ListViewItem(FoodNUM, 0)
                 item.SubItems.Add("")
                 item.SubItems(1).BackColor = Color.Green
                 item.SubItems.Add(Food)
@@ -140,7 +140,7 @@ Public Class Form1
 
             ElseIf myReader.Item("GI Glucose") <= 69 Then
 
-                item = New ListViewItem(Actual, 0)
+                item = New ListViewItem(FoodNUM, 0)
                 item.SubItems.Add("")
                 item.SubItems(1).BackColor = Color.Yellow
                 item.SubItems.Add(Food)
@@ -149,7 +149,7 @@ Public Class Form1
 
             Else
 
-                item = New ListViewItem(Actual, 0)
+                item = New ListViewItem(FoodNUM, 0)
                 item.SubItems.Add("")
                 item.SubItems(1).BackColor = Color.Red
                 item.SubItems.Add(Food)
@@ -222,19 +222,19 @@ Public Class Form1
 
             'We clear the list (cause it might currently contain crap)
             'We read from the data base 
-            Dim Actual, Food As String
+            Dim FoodNUM, Food As String
             While myReader.Read()
 
                 'we retieve data from the reader object via the "Array notation" 
 
-                Actual = myReader.Item("#")
+                FoodNUM = myReader.Item("#")
                 Food = myReader.Item("Food")
                 Dim item As ListViewItem
 
 
                 If myReader.Item("GI Glucose") <= 55 Then
 
-                    item = New ListViewItem(Actual, 0)
+                    item = New ListViewItem(FoodNUM, 0)
                     item.SubItems.Add("")
                     item.SubItems(1).BackColor = Color.Green
                     item.SubItems.Add(Food)
@@ -243,7 +243,7 @@ Public Class Form1
 
                 ElseIf myReader.Item("GI Glucose") <= 69 Then
 
-                    item = New ListViewItem(Actual, 0)
+                    item = New ListViewItem(FoodNUM, 0)
                     item.SubItems.Add("")
                     item.SubItems(1).BackColor = Color.Yellow
                     item.SubItems.Add(Food)
@@ -252,7 +252,7 @@ Public Class Form1
 
                 Else
 
-                    item = New ListViewItem(Actual, 0)
+                    item = New ListViewItem(FoodNUM, 0)
                     item.SubItems.Add("")
                     item.SubItems(1).BackColor = Color.Red
                     item.SubItems.Add(Food)
@@ -671,19 +671,19 @@ Public Class Form1
             'We clear the list (cause it might currently contain crap)
             'We read from the data base 
 
-            Dim Actual, Food As String
+            Dim FoodNUM, Food As String
             While myReader.Read()
 
                 'we retieve data from the reader object via the "Array notation" 
 
-                Actual = myReader.Item("#")
+                FoodNUM = myReader.Item("#")
                 Food = myReader.Item("Food")
                 Dim item As ListViewItem
 
 
                 If myReader.Item("GI Glucose") <= 55 Then
 
-                    item = New ListViewItem(Actual, 0)
+                    item = New ListViewItem(FoodNUM, 0)
                     item.SubItems.Add("")
                     item.SubItems(1).BackColor = Color.Green
                     item.SubItems.Add(Food)
@@ -692,7 +692,7 @@ Public Class Form1
 
                 ElseIf myReader.Item("GI Glucose") <= 69 Then
 
-                    item = New ListViewItem(Actual, 0)
+                    item = New ListViewItem(FoodNUM, 0)
                     item.SubItems.Add("")
                     item.SubItems(1).BackColor = Color.Yellow
                     item.SubItems.Add(Food)
@@ -701,7 +701,7 @@ Public Class Form1
 
                 Else
 
-                    item = New ListViewItem(Actual, 0)
+                    item = New ListViewItem(FoodNUM, 0)
                     item.SubItems.Add("")
                     item.SubItems(1).BackColor = Color.Red
                     item.SubItems.Add(Food)
@@ -745,19 +745,19 @@ Public Class Form1
         myReader = myCommand.ExecuteReader()
         'We clear the list (cause it might currently contain crap)
         'We read from the data base 
-        Dim Actual, Food As String
+        Dim FoodNUM, Food As String
         While myReader.Read()
 
             'we retieve data from the reader object via the "Array notation" 
 
-            Actual = myReader.Item("#")
+            FoodNUM = myReader.Item("#")
             Food = myReader.Item("Food")
             Dim item As ListViewItem
 
 
             If myReader.Item("GI Glucose") <= 55 Then
 
-                item = New ListViewItem(Actual, 0)
+                item = New ListViewItem(FoodNUM, 0)
                 item.SubItems.Add("")
                 item.SubItems(1).BackColor = Color.Green
                 item.SubItems.Add(Food)
@@ -766,7 +766,7 @@ Public Class Form1
 
             ElseIf myReader.Item("GI Glucose") <= 69 Then
 
-                item = New ListViewItem(Actual, 0)
+                item = New ListViewItem(FoodNUM, 0)
                 item.SubItems.Add("")
                 item.SubItems(1).BackColor = Color.Yellow
                 item.SubItems.Add(Food)
@@ -775,7 +775,7 @@ Public Class Form1
 
             Else
 
-                item = New ListViewItem(Actual, 0)
+                item = New ListViewItem(FoodNUM, 0)
                 item.SubItems.Add("")
                 item.SubItems(1).BackColor = Color.Red
                 item.SubItems.Add(Food)
@@ -816,20 +816,20 @@ Public Class Form1
         'We clear the list (cause it might currently contain crap)
         'We read from the data base 
 
-        Dim Actual, Food As String
+        Dim FoodNUM, Food As String
 
         While myReader.Read()
 
             'we retieve data from the reader object via the "Array notation" 
 
-            Actual = myReader.Item("#")
+            FoodNUM = myReader.Item("#")
             Food = myReader.Item("Food")
             Dim item As ListViewItem
 
 
             If myReader.Item("GI Glucose") <= 55 Then
 
-                item = New ListViewItem(Actual, 0)
+                item = New ListViewItem(FoodNUM, 0)
                 item.SubItems.Add("")
                 item.SubItems(1).BackColor = Color.Green
                 item.SubItems.Add(Food)
@@ -838,7 +838,7 @@ Public Class Form1
 
             ElseIf myReader.Item("GI Glucose") <= 69 Then
 
-                item = New ListViewItem(Actual, 0)
+                item = New ListViewItem(FoodNUM, 0)
                 item.SubItems.Add("")
                 item.SubItems(1).BackColor = Color.Yellow
                 item.SubItems.Add(Food)
@@ -847,7 +847,7 @@ Public Class Form1
 
             Else
 
-                item = New ListViewItem(Actual, 0)
+                item = New ListViewItem(FoodNUM, 0)
                 item.SubItems.Add("")
                 item.SubItems(1).BackColor = Color.Red
                 item.SubItems.Add(Food)
