@@ -173,7 +173,7 @@ Public Class Form1
         ' the error and closes the form. FileInfo.Length throws FileNotFoundException when the
         ' file is absent, so that case does not reach the message.
         If FileSize.Length = 147456 Then
-            'The file isnt tamp'ered with so we can load it up normally
+            'The file isnt tampered with so we can load it up normally
 
 
             OleDbConnection1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & System.AppDomain.CurrentDomain.BaseDirectory() & "/Glyco.mdb;Mode=Share Deny None"
@@ -282,7 +282,7 @@ Public Class Form1
             pnlLoad1002.Left = pnlLoad100.Left + pnlLoad100.Width
             pnlLoad1002.Width = 360 - pnlLoad100.Width
         Else
-            'The file has been tam'pered with so we disaply msgbox as such amnd compeltey exit
+            'The file has been tampered with so we disaply msgbox as such amnd compeltey exit
             MsgBox("The GlycoLoad Database has become corrupt, please go to http://www.glycoload.example/glycoload to download a new demo version or buy the full cersion", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "GlycoLoad Fatal Error")
             ' Closing the main form from Load ends Application.Run, so the program exits without
             ' showing the window.
@@ -548,7 +548,7 @@ Public Class Form1
     ''' </summary>
     Private Sub tbarOz_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbarOz.Scroll
 
-        'A2 we know if they move this bar then the other has to move, IF it is in the disabled it will automatically move as usual,, but a complication comes up when it is the enabled tbar
+        'We know if they move this bar then the other has to move, IF it is in the disabled it will automatically move as usual,, but a complication comes up when it is the enabled tbar
         '(So i think heer we sort of have to contraindicate, If they change the onez to gm then updServing should be equal, likewise if ounces then 1002 should be. I think its ounces down there, and gr up here
 
 
